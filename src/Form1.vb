@@ -483,6 +483,9 @@ Public Class Form1
         For Each c As CheckBox In FindAllControlsIterative(Me)
             c.Checked = False
         Next
+        ' Checking Install fires the handlers of the other two mode buttons, which re-enable the
+        ' install tabs and clear their options, so it comes before the defaults are set.
+        RadioButton1.Checked = True
         'Set default values
         removeCR.Checked = True
         removevda.Checked = True
@@ -490,9 +493,7 @@ Public Class Form1
         If CtxOptimize.Enabled = True Then CtxOptimize.Checked = True
         CRInstall.Checked = True
         RemoteAssistance.Checked = True
-        ' Checking Install fires the handlers of the other two mode buttons, which re-enable the
-        ' install tabs and clear their options.
-        RadioButton1.Checked = True
+        Excl_pvd.Checked = True
         VDAServer.Checked = True
 
         Installlocation.Text = "C:\Program files\Citrix"

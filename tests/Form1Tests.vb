@@ -26,6 +26,36 @@ Public Class Form1Tests
         Return f
     End Function
 
+    Private Shared Function Generate(f As Form1) As String
+        f.CmdLine.PerformClick()
+        Return f.Textoutput.Text
+    End Function
+
+    ''' <summary>Clicks a button that opens a modal dialog, and lets answer act on it once shown.</summary>
+    Private Shared Sub WithDialog(click As Button, answer As Action(Of Form))
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim d As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
+                                   If d Is Nothing Then Return
+                                   t.Stop()
+                                   answer(d)
+                               End Sub
+            t.Start()
+            click.PerformClick()
+        End Using
+    End Sub
+
+    ''' <summary>Clicks a button that opens a message box, answers it and returns its message.</summary>
+    Private Shared Function Answer(click As Button, reply As String) As String
+        Dim message As String = Nothing
+        WithDialog(click, Sub(d)
+                              ' Mono's message box draws its text itself and keeps it in this field.
+                              message = CStr(d.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d))
+                              d.Controls.OfType(Of Button)().First(Function(b) b.Text = reply).PerformClick()
+                          End Sub)
+        Return message
+    End Function
+
     <Fact>
     Public Sub J1_StartChecksVirtualMachineOnlyForAVirtualBios()
         Using f As Form1 = Start("VMware, Inc.")
@@ -37,6 +67,122 @@ Public Class Form1Tests
             Assert.False(f.virtualmachine.Checked)
             Assert.False(f.CtxOptimize.Enabled)
             Assert.False(f.CtxOptimize.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J2_InstallCommandTakesOneFlagPerTickedOption()
+        Using f As Form1 = Start()
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+            f.SilentMode.Checked = True
+            f.noreboot.Checked = True
+            f.InstallDir.Checked = True
+            f.Installlocation.Text = "D:\VDA"
+            f.WDDM.Checked = True
+            f.HDX3DPro.Checked = True
+            f.WinMediaAck.Checked = True
+            f.FW_HDXUDP.Checked = True
+            f.Excl_Telem.Checked = True
+            Dim expected As String = "XenDesktopVDASetup.exe /nocitrixwddm /noreboot /quiet /enable_remote_assistance /enable_hdx_3d_pro " &
+                "/installdir ""D:\VDA"" /no_mediafoundation_ack /enable_hdx_udp_ports /exclude ""Citrix Telemetry Service"",""Personal vDisk"" "
+            Assert.Equal(expected, Generate(f))
+            Assert.Equal(expected, Clipboard.GetText())
+            Assert.True(f.Button1.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J3_StandaloneCoreInstallerDropsReceiverAndLocksExclusions()
+        Using f As Form1 = Start()
+            f.StandaloneVDAInstaller.Checked = True
+            f.VDAWKSCore.Checked = True
+            Assert.False(f.CRInstall.Enabled)
+            Assert.False(f.TabPage4.Enabled)
+            Assert.Equal("VDAWorkstationCoreSetup.exe /enable_remote_assistance /components VDA ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J4_ControllersComeFromTheBoxesAndTheLastBoxCanBeRemoved()
+        Using f As Form1 = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            f.DDC1.Text = "ddc1.lab.local"
+            f.DDCAdd.PerformClick()
+            f.TabPage2.Controls("DDC2").Text = "ddc2.lab.local"
+            Assert.Equal("XenDesktopVDASetup.exe /controllers ""ddc1.lab.local ddc2.lab.local"" /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+            Assert.Equal("Delete entry :" & vbCrLf & "ddc2.lab.local", Answer(f.DDCRemove, "Yes"))
+            Assert.False(f.TabPage2.Controls.ContainsKey("DDC2"))
+            Assert.False(f.DDCRemove.Enabled)
+            Assert.Equal("XenDesktopVDASetup.exe /controllers ""ddc1.lab.local"" /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J5_ReconfigureCommand()
+        Using f As Form1 = Start()
+            f.RadioButton2.Checked = True
+            f.reconfig_noreboot.Checked = True
+            f.reconfig_silent.Checked = True
+            f.portnumber.Checked = True
+            f.vdaport.Text = "8080"
+            f.FW_HDX.Checked = True
+            f.DDC1.Text = "ddc1.lab.local"
+            Assert.Equal("XenDesktopVDASetup.exe /reconfigure /noreboot /enable_hdx_ports /quiet /portnumber 8080 /controllers ""ddc1.lab.local"" ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J6_UninstallCommand()
+        Using f As Form1 = Start()
+            f.RadioButton3.Checked = True
+            Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
+            f.remove_sendexperiencemetrics.Checked = True
+            f.remove_noreboot.Checked = True
+            f.remove_silent.Checked = True
+            Assert.Equal("XenDesktopVDASetup.exe /removeall /sendexperiencemetrics /noreboot /quiet ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J7_SaveWritesTheCommandToABatchFile()
+        Dim batch As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cmd")
+        Using f As Form1 = Start()
+            f.RadioButton3.Checked = True
+            Dim command As String = Generate(f)
+            WithDialog(f.Button1, Sub(d)
+                                      d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "CitrixVDAInstall.cmd").Text = batch
+                                      d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                  End Sub)
+            Assert.Equal({"@echo off", "echo *** Citrix VDA Installation ***", command}, File.ReadAllLines(batch))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J8_ResetRestoresDefaultsAndDropsAddedBoxes()
+        Using f As Form1 = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            f.DDC1.Text = "ddc1.lab.local"
+            f.DDCAdd.PerformClick()
+            f.DDCAdd.PerformClick()
+            f.SilentMode.Checked = True
+            f.CRInstall.Checked = False
+            f.RemoteAssistance.Checked = False
+            f.InstallDir.Checked = True
+            f.Installlocation.Text = "D:\VDA"
+            f.RadioButton3.Checked = True
+            f.removeCR.Checked = False
+            Generate(f)
+            f.Reset.PerformClick()
+            Assert.False(f.TabPage2.Controls.ContainsKey("DDC2"))
+            Assert.False(f.TabPage2.Controls.ContainsKey("DDC3"))
+            Assert.Equal("controler.fqdn", f.DDC1.Text)
+            Assert.Equal("", f.Textoutput.Text)
+            Assert.False(f.Button1.Enabled)
+            Assert.True(f.RadioButton1.Checked)
+            Assert.Equal("C:\Program files\Citrix", f.Installlocation.Text)
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+            f.RadioButton3.Checked = True
+            Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
         End Using
     End Sub
 End Class
