@@ -267,6 +267,9 @@ Public Class Form1
             Excl_MIS.Checked = False
             Excl_UPS.Checked = False
             Excl_Telem.Checked = False
+            PDFPrinter.Checked = False
+            CitrixSupportabilityTools.Checked = False
+            Smarttoolsagent.Checked = False
             ' Remote PC clears every exclusion and locks the exclusion tab.
             TabPage4.Enabled = False
 
@@ -385,7 +388,7 @@ Public Class Form1
             Next
             If tmpcomponet <> "" Then
                 ' Each item ends with a comma, so this drops the last one. Two boxes give:
-                ' /exclude "Personal vDisk","Citrix Telemetry Service"
+                ' /exclude "Citrix Telemetry Service","Personal vDisk"
                 If tmpcomponet.LastIndexOf(",") = tmpcomponet.Length - 1 Then tmpcomponet = tmpcomponet.Remove(tmpcomponet.LastIndexOf(","))
                 vdacmdline += "/exclude " + tmpcomponet.Trim() + " "
             End If

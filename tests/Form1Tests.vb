@@ -185,4 +185,158 @@ Public Class Form1Tests
             Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
         End Using
     End Sub
+
+    Private Const Defaults As String = "XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" "
+
+    <Fact>
+    Public Sub StandaloneTypePicksTheExecutable()
+        Using f As Form1 = Start()
+            f.StandaloneVDAInstaller.Checked = True
+            Assert.Equal("VDAServerSetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+            f.VDAWKS.Checked = True
+            Assert.Equal("VDAWorkstationSetup.exe /enable_remote_assistance ", Generate(f))
+            f.StandaloneVDAInstaller.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SiteGuidAndControllersExcludeEachOther()
+        Using f As Form1 = Start()
+            f.DDC1.Text = "ddc1.lab.local"
+            Assert.False(f.siteguid.Enabled)
+            f.DDC1.Text = "controler.fqdn"
+            Assert.True(f.siteguid.Enabled)
+            f.siteguid.Text = "1234-abcd"
+            Assert.False(f.DDC1.Enabled)
+            Assert.False(f.DDCAdd.Enabled)
+            Assert.Equal("XenDesktopVDASetup.exe /site_guid 1234-abcd /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+            f.siteguid.Text = ""
+            Assert.True(f.DDC1.Enabled)
+            Assert.True(f.DDCAdd.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PlaceholderAndEmptyControllerBoxesAreLeftOut()
+        Using f As Form1 = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            For i As Integer = 2 To 4
+                f.DDCAdd.PerformClick()
+            Next
+            f.TabPage2.Controls("DDC2").Text = "ddc2.lab.local"
+            Assert.Equal(Defaults, Generate(f))
+            f.DDC1.Text = "ddc1.lab.local"
+            f.TabPage2.Controls("DDC3").Text = ""
+            Assert.Equal("XenDesktopVDASetup.exe /controllers ""ddc1.lab.local ddc2.lab.local"" /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeventhControllerBoxIsRefusedAndNoKeepsTheLastBox()
+        Using f As Form1 = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            For i As Integer = 2 To 6
+                f.DDCAdd.PerformClick()
+            Next
+            Assert.Equal(New System.Drawing.Point(109, 226), f.TabPage2.Controls("DDC6").Location)
+            Assert.Equal("The maximum number allowed in the tool is 6", Answer(f.DDCAdd, "OK"))
+            Assert.False(f.TabPage2.Controls.ContainsKey("DDC7"))
+            Assert.Equal("Delete entry :" & vbCrLf & "controler.fqdn", Answer(f.DDCRemove, "No"))
+            Assert.True(f.TabPage2.Controls.ContainsKey("DDC6"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ComponentsVdaOnlyWithoutReceiver()
+        Using f As Form1 = Start()
+            f.CRInstall.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /components VDA /exclude ""Personal vDisk"" ", Generate(f))
+            f.StandaloneVDAInstaller.Checked = True
+            f.VDAWKSCore.Checked = True
+            f.VDAWKS.Checked = True
+            Assert.True(f.CRInstall.Checked)
+            Assert.Equal("VDAWorkstationSetup.exe /enable_remote_assistance ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExcludeListTakesTheTickedCaptionsOnly()
+        Using f As Form1 = Start()
+            f.PDFPrinter.Checked = True
+            f.Excl_pvd.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Citrix PDF Printer Driver"" ", Generate(f))
+            f.PDFPrinter.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PathOptionsAreEmittedOnlyWhileTicked()
+        Using f As Form1 = Start()
+            f.LogPath.Checked = True
+            f.Logpathlocation.Text = "D:\Logs"
+            f.temppath.Checked = True
+            f.tempfilelocation.Text = "D:\Temp"
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /logpath ""D:\Logs"" /tempdir ""D:\Temp"" /exclude ""Personal vDisk"" ", Generate(f))
+            f.LogPath.Checked = False
+            f.temppath.Checked = False
+            Assert.Equal("%TEMP%\Citrix\XenDesktop Installer", f.Logpathlocation.Text)
+            Assert.False(f.tempfilelocation.Enabled)
+            Assert.Equal(Defaults, Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RealTimeAudioForcesTheHdxPorts()
+        Using f As Form1 = Start()
+            f.RT_Audio.Checked = True
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /enable_real_time_transport /enable_hdx_ports /exclude ""Personal vDisk"" ", Generate(f))
+            f.RT_Audio.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /enable_hdx_ports /exclude ""Personal vDisk"" ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemotePcClearsEveryExclusionAndLocksTheTab()
+        Using f As Form1 = Start()
+            For Each cb As CheckBox In f.TabPage4.Controls.OfType(Of CheckBox)()
+                cb.Checked = True
+            Next
+            f.remotepc.Checked = True
+            Assert.False(f.TabPage4.Enabled)
+            Assert.Equal("XenDesktopVDASetup.exe /remotepc /enable_remote_assistance ", Generate(f))
+            f.remotepc.Checked = False
+            Assert.True(f.TabPage4.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UninstallRemovesOneComponentUnlessBothAreTicked()
+        Using f As Form1 = Start()
+            f.RadioButton3.Checked = True
+            f.removevda.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /remove /components PLUGINS ", Generate(f))
+            f.removevda.Checked = True
+            f.removeCR.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe /remove /components VDA ", Generate(f))
+            f.removevda.Checked = False
+            Assert.Equal("XenDesktopVDASetup.exe ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeavingReconfigureClearsItsOptionsAndPutsThePortBackTo80()
+        Using f As Form1 = Start()
+            f.RadioButton2.Checked = True
+            f.portnumber.Checked = True
+            f.vdaport.Text = "8080"
+            f.reconfig_silent.Checked = True
+            f.RadioButton1.Checked = True
+            f.RadioButton2.Checked = True
+            Assert.Equal("80", f.vdaport.Text)
+            Assert.False(f.vdaport.Enabled)
+            Assert.Equal("XenDesktopVDASetup.exe /reconfigure ", Generate(f))
+        End Using
+    End Sub
 End Class
