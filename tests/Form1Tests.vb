@@ -6,6 +6,7 @@
 ''' </summary>
 Public Class Form1Tests
     Private Const NoVmBios As String = "Phoenix Technologies LTD"
+    Private Const Defaults As String = "XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" "
 
     Shared Sub New()
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
@@ -73,7 +74,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub J2_InstallCommandTakesOneFlagPerTickedOption()
         Using f As Form1 = Start()
-            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
+            Assert.Equal(Defaults, Generate(f))
             f.SilentMode.Checked = True
             f.noreboot.Checked = True
             f.InstallDir.Checked = True
@@ -185,8 +186,6 @@ Public Class Form1Tests
             Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
         End Using
     End Sub
-
-    Private Const Defaults As String = "XenDesktopVDASetup.exe /enable_remote_assistance /exclude ""Personal vDisk"" "
 
     <Fact>
     Public Sub StandaloneTypePicksTheExecutable()
