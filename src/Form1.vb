@@ -480,6 +480,7 @@ Public Class Form1
             Me.DDCRemove.Enabled = False
         End While
 
+        siteguid.Text = ""
         DDC1.Text = "controler.fqdn"
 
         ' Uncheck every checkbox of the form
@@ -496,8 +497,12 @@ Public Class Form1
         If CtxOptimize.Enabled = True Then CtxOptimize.Checked = True
         CRInstall.Checked = True
         RemoteAssistance.Checked = True
-        Excl_pvd.Checked = True
+        ' Checking VDAServer locks the workstation options and unchecks Personal vDisk. The
+        ' standalone box is unchecked by now, so its unchecked branch is run again to undo that,
+        ' as at start, and Personal vDisk is checked after it.
         VDAServer.Checked = True
+        StandaloneVDAInstaller_CheckedChanged(StandaloneVDAInstaller, EventArgs.Empty)
+        Excl_pvd.Checked = True
 
         Installlocation.Text = "C:\Program files\Citrix"
         Logpathlocation.Text = "%TEMP%\Citrix\XenDesktop Installer"

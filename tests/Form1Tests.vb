@@ -188,6 +188,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ResetEmptiesTheSiteGuidAndUnlocksTheWorkstationOptions()
+        Using f As Form1 = Start()
+            f.siteguid.Text = "5f3e1c2a-77aa-4b1e"
+            f.Reset.PerformClick()
+            Assert.True(f.DDC1.Enabled)
+            Assert.True(f.DDCAdd.Enabled)
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+            f.StandaloneVDAInstaller.Checked = True
+            f.VDAWKS.Checked = True
+            f.Reset.PerformClick()
+            Assert.All({f.baseimage, f.WDDM, f.remotepc, f.servervdi}, Sub(c) Assert.True(c.Enabled, c.Name))
+            f.baseimage.Checked = True
+            f.WDDM.Checked = True
+            f.servervdi.Checked = True
+            Assert.Equal("XenDesktopVDASetup.exe /baseimage /nocitrixwddm /servervdi /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StandaloneTypePicksTheExecutable()
         Using f As Form1 = Start()
             f.StandaloneVDAInstaller.Checked = True
