@@ -4,6 +4,8 @@ Public Class Form1
     ''' are named "DDC" plus this count, and DDCRemove_Click and Reset_Click find them by that name.
     ''' </summary>
     Private DDCNb As Integer = 1
+    ''' <summary>This is set at load when the BIOS names a virtual machine, and Reset_Click reads it.</summary>
+    Private VirtualBios As Boolean = False
 
     Private Sub StandaloneVDAInstaller_CheckedChanged(sender As Object, e As EventArgs) Handles StandaloneVDAInstaller.CheckedChanged
         If StandaloneVDAInstaller.Checked = True Then
@@ -157,6 +159,7 @@ Public Class Form1
             CtxOptimize.Enabled = True
             CtxOptimize.Checked = True
             virtualmachine.Checked = True
+            VirtualBios = True
         Else
             CtxOptimize.Enabled = False
             CtxOptimize.Checked = False
@@ -177,20 +180,21 @@ Public Class Form1
     End Sub
 
     Public Shared Function GetProcessText(ByVal process As String, ByVal param As String, Optional ByVal workingDir As String = "") As String
-        Dim p As New Process
-        p.StartInfo.FileName = process
-        ' An empty workingDir keeps the default working directory.
-        If workingDir <> "" Then p.StartInfo.WorkingDirectory = workingDir
-        p.StartInfo.Arguments = param
-        p.StartInfo.UseShellExecute = False
-        p.StartInfo.CreateNoWindow = True
-        p.StartInfo.RedirectStandardOutput = True
-        p.Start()
-        ' Output is read to the end before waiting, so a full stdout pipe cannot block the child
-        ' process. stderr is not captured.
-        Dim s As String = p.StandardOutput.ReadToEnd
-        p.WaitForExit()
-        Return s
+        Using p As New Process
+            p.StartInfo.FileName = process
+            ' An empty workingDir keeps the default working directory.
+            If workingDir <> "" Then p.StartInfo.WorkingDirectory = workingDir
+            p.StartInfo.Arguments = param
+            p.StartInfo.UseShellExecute = False
+            p.StartInfo.CreateNoWindow = True
+            p.StartInfo.RedirectStandardOutput = True
+            p.Start()
+            ' Output is read to the end before waiting, so a full stdout pipe cannot block the child
+            ' process. stderr is not captured.
+            Dim s As String = p.StandardOutput.ReadToEnd
+            p.WaitForExit()
+            Return s
+        End Using
     End Function
 
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
@@ -283,6 +287,7 @@ Public Class Form1
     Private Sub CEIP_CheckedChanged(sender As Object, e As EventArgs) Handles CEIP.CheckedChanged
         If CEIP.Checked = True Then
             sendexperiencemetrics.Enabled = False
+            sendexperiencemetrics.Checked = False
         Else
             sendexperiencemetrics.Enabled = True
         End If
@@ -493,7 +498,7 @@ Public Class Form1
         'Set default values
         removeCR.Checked = True
         removevda.Checked = True
-        If virtualmachine.Enabled = True Then virtualmachine.Checked = True
+        If VirtualBios = True Then virtualmachine.Checked = True
         If CtxOptimize.Enabled = True Then CtxOptimize.Checked = True
         CRInstall.Checked = True
         RemoteAssistance.Checked = True

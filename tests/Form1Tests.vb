@@ -89,6 +89,9 @@ Public Class Form1Tests
             Assert.Equal(expected, Generate(f))
             Assert.Equal(expected, Clipboard.GetText())
             Assert.True(f.Button1.Enabled)
+            f.sendexperiencemetrics.Checked = True
+            f.CEIP.Checked = True
+            Assert.Equal(expected.Replace("/enable_remote_assistance ", "/enable_remote_assistance /disableexperiencemetrics "), Generate(f))
         End Using
     End Sub
 
@@ -181,9 +184,14 @@ Public Class Form1Tests
             Assert.False(f.Button1.Enabled)
             Assert.True(f.RadioButton1.Checked)
             Assert.Equal("C:\Program files\Citrix", f.Installlocation.Text)
-            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+            Assert.Equal(Defaults, Generate(f))
             f.RadioButton3.Checked = True
             Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
+        End Using
+        Using f As Form1 = Start("VMware, Inc.")
+            f.virtualmachine.Checked = False
+            f.Reset.PerformClick()
+            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
         End Using
     End Sub
 
@@ -194,7 +202,7 @@ Public Class Form1Tests
             f.Reset.PerformClick()
             Assert.True(f.DDC1.Enabled)
             Assert.True(f.DDCAdd.Enabled)
-            Assert.Equal("XenDesktopVDASetup.exe /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+            Assert.Equal(Defaults, Generate(f))
             f.StandaloneVDAInstaller.Checked = True
             f.VDAWKS.Checked = True
             f.Reset.PerformClick()
@@ -202,7 +210,7 @@ Public Class Form1Tests
             f.baseimage.Checked = True
             f.WDDM.Checked = True
             f.servervdi.Checked = True
-            Assert.Equal("XenDesktopVDASetup.exe /baseimage /nocitrixwddm /servervdi /enable_remote_assistance /virtualmachine /optimize /exclude ""Personal vDisk"" ", Generate(f))
+            Assert.Equal("XenDesktopVDASetup.exe /baseimage /nocitrixwddm /servervdi /enable_remote_assistance /exclude ""Personal vDisk"" ", Generate(f))
         End Using
     End Sub
 
