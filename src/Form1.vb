@@ -78,7 +78,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles DDCAdd.Click
+    Private Sub DDCAdd_Click(sender As Object, e As EventArgs) Handles DDCAdd.Click
         If DDCNb < 6 Then
 
             ' Create new TextBox for DDC entry
@@ -87,8 +87,7 @@ Public Class Form1
             ' DDC2 when only DDC1 exists.
             DDCNb = DDCNb + 1
             Me.DDCRemove.Enabled = True
-            Dim Ddcid As String = "DDC" + DDCNb.ToString
-            tbDDCEntry.Name = Ddcid
+            tbDDCEntry.Name = "DDC" + DDCNb.ToString
             tbDDCEntry.Text = "controler.fqdn"
             tbDDCEntry.TabIndex = DDCNb + 1
             ' Rows are 36 px apart below DDC1 at y 46. DDCNb 2 gives 46 + 36 = 82, and 6 gives
@@ -107,7 +106,7 @@ Public Class Form1
             End Select
             tbDDCEntry.Width = 238
             tbDDCEntry.Height = 21
-            tabPage2.Controls.Add(tbDDCEntry)
+            TabPage2.Controls.Add(tbDDCEntry)
         Else
             MsgBox("The maximum number allowed in the tool is 6", MsgBoxStyle.Information)
 
@@ -225,10 +224,10 @@ Public Class Form1
 
     Private Sub DDCRemove_Click(sender As Object, e As EventArgs) Handles DDCRemove.Click
         ' Only the highest-numbered box can be removed, and it is found by the naming rule kept by
-        ' Button2_Click.
-        Dim ddcid As Control() = tabPage2.Controls.Find("DDC" + DDCNb.ToString, True)
+        ' DDCAdd_Click.
+        Dim ddcid As Control() = TabPage2.Controls.Find("DDC" + DDCNb.ToString, True)
         If MsgBox("Delete entry :" + vbCrLf + ddcid(0).Text, MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-            tabPage2.Controls.Remove(ddcid(0))
+            TabPage2.Controls.Remove(ddcid(0))
             DDCNb = DDCNb - 1
             If DDCNb = 1 Then
                 Me.DDCRemove.Enabled = False
@@ -342,7 +341,7 @@ Public Class Form1
                 ' Every TextBox on the page is taken, in Controls order: the designer boxes first,
                 ' then added boxes in the order they were created. siteguid is also a TextBox
                 ' here, but it is empty in this branch, so the empty-text test skips it.
-                For Each tb As Control In tabPage2.Controls
+                For Each tb As Control In TabPage2.Controls
                     If tb.GetType Is GetType(TextBox) Then
                         If tb.Text.ToLower <> "controler.fqdn" And tb.Text <> "" Then tmpControlers = tmpControlers + tb.Text + " "
                     End If
@@ -411,7 +410,7 @@ Public Class Form1
             ' A non-placeholder DDC1 has already cleared siteguid through DDC1_TextChanged, so
             ' siteguid adds nothing to the list.
             If DDC1.Text.ToLower <> "controler.fqdn" Then
-                For Each tb As Control In tabPage2.Controls
+                For Each tb As Control In TabPage2.Controls
                     If tb.GetType Is GetType(TextBox) Then
                         If tb.Text.ToLower <> "controler.fqdn" And tb.Text <> "" Then tmpControlers = tmpControlers + tb.Text + " "
                     End If
@@ -478,8 +477,8 @@ Public Class Form1
         Dim i As Integer = DDCNb
         ' This removes added boxes from the highest number down to DDC2. DDC1 is never removed.
         While i > 1
-            Dim ddcid As Control() = tabPage2.Controls.Find("DDC" + DDCNb.ToString, True)
-            tabPage2.Controls.Remove(ddcid(0))
+            Dim ddcid As Control() = TabPage2.Controls.Find("DDC" + DDCNb.ToString, True)
+            TabPage2.Controls.Remove(ddcid(0))
             DDCNb = DDCNb - 1
             i = i - 1
             Me.DDCRemove.Enabled = False
@@ -584,9 +583,7 @@ Public Class Form1
         SaveFileDialog.OverwritePrompt = True
         SaveFileDialog.AddExtension = True
 
-        Dim dialogResult As DialogResult = SaveFileDialog.ShowDialog()
-
-        If dialogResult = System.Windows.Forms.DialogResult.OK Then
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then
             Dim fileWriter As System.IO.StreamWriter
             ' CreateText replaces an existing file. OverwritePrompt has already asked the user.
             fileWriter = System.IO.File.CreateText(SaveFileDialog.FileName)
