@@ -58,7 +58,7 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub J1_StartChecksVirtualMachineOnlyForAVirtualBios()
+    Public Sub StartChecksVirtualMachineOnlyForAVirtualBios()
         Using f As Form1 = Start("VMware, Inc.")
             Assert.True(f.virtualmachine.Checked)
             Assert.True(f.CtxOptimize.Enabled)
@@ -72,7 +72,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J2_InstallCommandTakesOneFlagPerTickedOption()
+    Public Sub InstallCommandTakesOneFlagPerTickedOption()
         Using f As Form1 = Start()
             Assert.Equal(Defaults, Generate(f))
             f.SilentMode.Checked = True
@@ -96,7 +96,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J3_StandaloneCoreInstallerDropsReceiverAndLocksExclusions()
+    Public Sub StandaloneCoreInstallerDropsReceiverAndLocksExclusions()
         Using f As Form1 = Start()
             f.StandaloneVDAInstaller.Checked = True
             f.VDAWKSCore.Checked = True
@@ -107,7 +107,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J4_ControllersComeFromTheBoxesAndTheLastBoxCanBeRemoved()
+    Public Sub ControllersComeFromTheBoxesAndTheLastBoxCanBeRemoved()
         Using f As Form1 = Start()
             f.TabControl1.SelectedTab = f.TabPage2
             f.DDC1.Text = "ddc1.lab.local"
@@ -122,7 +122,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J5_ReconfigureCommand()
+    Public Sub ReconfigureCommand()
         Using f As Form1 = Start()
             f.RadioButton2.Checked = True
             f.reconfig_noreboot.Checked = True
@@ -136,7 +136,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J6_UninstallCommand()
+    Public Sub UninstallCommand()
         Using f As Form1 = Start()
             f.RadioButton3.Checked = True
             Assert.Equal("XenDesktopVDASetup.exe /removeall ", Generate(f))
@@ -148,7 +148,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J7_SaveWritesTheCommandToABatchFile()
+    Public Sub SaveWritesTheCommandToABatchFile()
         Dim batch As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cmd")
         Using f As Form1 = Start()
             f.RadioButton3.Checked = True
@@ -162,7 +162,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub J8_ResetRestoresDefaultsAndDropsAddedBoxes()
+    Public Sub ResetRestoresDefaultsAndDropsAddedBoxes()
         Using f As Form1 = Start()
             f.TabControl1.SelectedTab = f.TabPage2
             f.DDC1.Text = "ddc1.lab.local"
